@@ -94,9 +94,13 @@ Public Class solneTro
                     btn(button).Transparency = 15
                     btn(button).ToggleBackColor = False
                     btn(button).ToggleColor = Color.SlateGray
-                    AddHandler btn(button).Click, AddressOf OnClickBtn
-
                     Me.Controls.Add(btn(button))
+                    If button < 38 Then
+                        AddHandler btn(button).Click, AddressOf OnClickBtn
+                    Else
+                        ' The LEAP cell is no day: it takes no click, and stands in front of labMessage.
+                        btn(button).BringToFront()
+                    End If
                 End If
 
             Next col

@@ -169,7 +169,7 @@ Public Class solneTro
 
             Next
 
-            If showLeapYearX = True Then
+            If showLeapYearX = True AndAlso btn(38) IsNot Nothing Then
                 If Date.IsLeapYear(DF.Year) = True Then
                     btn(38).Enabled = True
                     btn(38).Text = "LEAP"

@@ -190,9 +190,9 @@ Public Class solneTro
     Private Sub OnClickBtn(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' Tag holds the cell index set in showCalendar, and the cell text is the day number.
-        Dim btnTag As Object = CInt(CType(sender, Control).Tag)
+        Dim btnTag As Integer = CInt(CType(sender, Control).Tag)
 
-        currentDateX = New Date(CDate(currentDateX).Year, CDate(currentDateX).Month, CInt(btn(CInt(btnTag)).Text))
+        currentDateX = New Date(currentDateX.Year, currentDateX.Month, CInt(btn(btnTag).Text))
         ' firstSelected alternates: 0 means this click starts a range, 1 means it ends it.
         Select Case firstSelected
 
@@ -207,16 +207,16 @@ Public Class solneTro
                     btn(d2).ThemeColor = Color.LightGray
                 End If
                 ' d1 and d2 are cell indices, not day numbers.
-                d1 = CInt(btnTag)
-                btn(CInt(btnTag)).ThemeColor = Color.SteelBlue
+                d1 = btnTag
+                btn(btnTag).ThemeColor = Color.SteelBlue
                 sDate = currentDateX
                 firstSelected = 1
             Case 1
                 If d2 > 0 Then
                     btn(d2).ThemeColor = Color.LightGray
                 End If
-                d2 = CInt(btnTag)
-                btn(CInt(btnTag)).ThemeColor = Color.SteelBlue
+                d2 = btnTag
+                btn(btnTag).ThemeColor = Color.SteelBlue
                 eDate = currentDateX
                 firstSelected = 0
         End Select

@@ -14,9 +14,9 @@ Public Class solneTro
     Public oneDate As Boolean = False
     Public twoDates As Boolean = False
 
-    Private startDay As Integer = 0
-    Private d1 As Integer = 0
-    Private d2 As Integer = 0
+    Private markedCell As Integer = 0
+    Private startCell As Integer = 0
+    Private endCell As Integer = 0
 
     Private sDate As Date = Date.Now
     Private eDate As Date = Date.Now
@@ -160,7 +160,7 @@ Public Class solneTro
                             labDateRange.Text = DF.ToShortDateString + " - " + DF.ToShortDateString
                             RaiseEvent sDateChanged(DF)
                             RaiseEvent eDateChanged(DF)
-                            startDay = i
+                            markedCell = i
 
                         End If
 
@@ -197,25 +197,24 @@ Public Class solneTro
         Select Case firstSelected
 
             Case 0
-                If startDay > 0 Then
-                    btn(startDay).ThemeColor = Color.LightGray
+                If markedCell > 0 Then
+                    btn(markedCell).ThemeColor = Color.LightGray
                 End If
-                If d1 > 0 Then
-                    btn(d1).ThemeColor = Color.LightGray
+                If startCell > 0 Then
+                    btn(startCell).ThemeColor = Color.LightGray
                 End If
-                If d2 > 0 Then
-                    btn(d2).ThemeColor = Color.LightGray
+                If endCell > 0 Then
+                    btn(endCell).ThemeColor = Color.LightGray
                 End If
-                ' d1 and d2 are cell indices, not day numbers.
-                d1 = btnTag
+                startCell = btnTag
                 btn(btnTag).ThemeColor = Color.SteelBlue
                 sDate = currentDateX
                 firstSelected = 1
             Case 1
-                If d2 > 0 Then
-                    btn(d2).ThemeColor = Color.LightGray
+                If endCell > 0 Then
+                    btn(endCell).ThemeColor = Color.LightGray
                 End If
-                d2 = btnTag
+                endCell = btnTag
                 btn(btnTag).ThemeColor = Color.SteelBlue
                 eDate = currentDateX
                 firstSelected = 0
